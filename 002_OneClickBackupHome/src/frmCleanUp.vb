@@ -147,7 +147,7 @@ Public Class frmCleanUp
                 FolderSize = 0
                 FolderSize = CalcSpace(CType(tmpVar, String))
                 FolderSizeString = ConvetToTBGBMBKB(FolderSize)
-                FolderName = Split(CType(tmpVar, String), "\")
+                FolderName = Split(CType(tmpVar, String), IO.Path.DirectorySeparatorChar)
                 BackgroundWorker.ReportProgress(0, (FolderName(UBound(FolderName)) & Chr(9) & FolderSizeString).ToString)
                 Application.DoEvents()
             Next

@@ -14,7 +14,7 @@ Public Class frmRestoreold
                 Dim FoundPath() As String
                 ' The last segment of the path is the folder name. Example: "D:\Backups\Set1"
                 ' gives "Set1".
-                FoundPath = Split(foundFile, "\")
+                FoundPath = Split(foundFile, IO.Path.DirectorySeparatorChar)
                 cbBackups.Items.Add(FoundPath(UBound(FoundPath)))
             Next
         Catch ex As Exception
@@ -27,7 +27,7 @@ Public Class frmRestoreold
         For Each foundFile As String In My.Computer.FileSystem.GetDirectories(My.Settings.BackupPath & "\" & cbBackups.SelectedItem)
             Dim FoundPath() As String
             Dim ck As Boolean
-            FoundPath = Split(foundFile, "\")
+            FoundPath = Split(foundFile, IO.Path.DirectorySeparatorChar)
             ck = True
             ' A known folder name enables its check box. Any other folder name is offered in
             ' clbOtherFolders.
@@ -194,7 +194,7 @@ Public Class frmRestoreold
         Try
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(SourcePath)
                 Dim srcPath() As String
-                srcPath = Split(foundFile, "\")
+                srcPath = Split(foundFile, IO.Path.DirectorySeparatorChar)
                 Try
                     Application.DoEvents()
                     Try
@@ -222,7 +222,7 @@ Public Class frmRestoreold
             'Now look for directories and run recursively
             For Each foundFile As String In My.Computer.FileSystem.GetDirectories(SourcePath)
                 Dim sdirPath() As String
-                sdirPath = Split(foundFile, "\")
+                sdirPath = Split(foundFile, IO.Path.DirectorySeparatorChar)
                 ' The subfolder is created before recursing, so its files have somewhere to land.
                 My.Computer.FileSystem.CreateDirectory(DestPath & "\" & sdirPath(UBound(sdirPath)))
                 CopyFoldersFiles(foundFile, DestPath & "\" & sdirPath(UBound(sdirPath)))

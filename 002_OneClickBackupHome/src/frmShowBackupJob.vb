@@ -1,11 +1,13 @@
 Public Class frmShowBackupJob
-#Region "API call for timing a backup job"
+#Region "Tick counter for timing a backup job"
     ' *********************************************
     ' *     PUT THIS IN A MODULE OR CLASS         *
     ' *     (CALL ... FUNCTION GetTickCount       *
     ' *     RETURNS Long                          *
     ' *********************************************
-    Private Declare Function GetTickCount Lib "kernel32" () As Long
+    Private Function GetTickCount() As Long
+        Return Environment.TickCount
+    End Function
 #End Region
     ''' <summary>
     ''' The caller must set these before the form loads, because Load runs the whole backup at once.
@@ -44,7 +46,7 @@ Public Class frmShowBackupJob
         Call StartTimer()
         ' The job number is raised before the backup starts. It tags log rows, error rows and
         ' JobNumber.txt for this run.
-        My.Settings.JobNumber = My.Settings.JobNumber + 1
+        My.Settings.JobNumber = Val(My.Settings.JobNumber) + 1
         JobNumber = My.Settings.JobNumber
         frmMain.IsBackupRunning = True
         ctlCancel.Enabled = True
@@ -52,7 +54,9 @@ Public Class frmShowBackupJob
         blnRequestCancel = False
         ' The whole job runs inside Load. Showing the form first makes it visible before the long
         ' synchronous work starts. DoEvents calls keep it repainting and let the Cancel click
-        ' through.
+        ' through. Under Mono, Show alone does nothing while Load runs inside ShowDialog; hiding
+        ' first lets Show put the window on screen.
+        Me.Hide()
         Me.Show()
         lstShowBackupLog.Items.Clear()
 
@@ -251,7 +255,7 @@ Public Class frmShowBackupJob
 
             For Each folder As String In My.Computer.FileSystem.GetDirectories(drive)
                 Fount = True
-                OldestArray = Split(folder, "\")
+                OldestArray = Split(folder, IO.Path.DirectorySeparatorChar)
                 ' Folder names are compared as strings. A "yyyy_MM_dd_HH_mm" stamp is fixed-width
                 ' and zero-padded, so string order is the same as time order. Only names that sort
                 ' below the current stamp can become the oldest.
@@ -371,13 +375,17 @@ Public Class frmShowBackupJob
         Catch ex As Exception
 
         End Try
-        If ckbDesktop.Checked = True Then
-            If blnRequestCancel = False Then
-                My.Computer.FileSystem.CreateDirectory(DestDesktop)
-                CopyFoldersFiles(My.Computer.FileSystem.SpecialDirectories.Desktop, DestDesktop, ssSummaryName, ssErrorName)
-                Application.DoEvents()
+        Try
+            If ckbDesktop.Checked = True Then
+                If blnRequestCancel = False Then
+                    My.Computer.FileSystem.CreateDirectory(DestDesktop)
+                    CopyFoldersFiles(My.Computer.FileSystem.SpecialDirectories.Desktop, DestDesktop, ssSummaryName, ssErrorName)
+                    Application.DoEvents()
+                End If
             End If
-        End If
+        Catch ex As Exception
+
+        End Try
         Try
             If ckbFavorites.Checked = True Then
                 If blnRequestCancel = True Then
@@ -459,7 +467,7 @@ Public Class frmShowBackupJob
                     My.Computer.FileSystem.CreateDirectory(Drive)
                     CopyTo = CopyFrom(0) & "\"
                 Else
-                    CopyFrom = Split(SingleLocation, "\")
+                    CopyFrom = Split(SingleLocation, IO.Path.DirectorySeparatorChar)
                     Drive = OutputFolder & CopyFrom(UBound(CopyFrom)) & "\"
                     My.Computer.FileSystem.CreateDirectory(Drive)
                     CopyTo = SingleLocation
@@ -512,7 +520,7 @@ Public Class frmShowBackupJob
                 End If
             End If
 
-            FileName = Split(f, "\")
+            FileName = Split(f, IO.Path.DirectorySeparatorChar)
             Try
                 lbFileName.Text = FileName(UBound(FileName))
                 CopyFileSize = My.Computer.FileSystem.GetFileInfo(f).Length
@@ -589,7 +597,7 @@ Public Class frmShowBackupJob
         For Each folder In My.Computer.FileSystem.GetDirectories(SourcePath)
             Try
                 If blnRequestCancel = False Then
-                    FileName = Split(folder, "\")
+                    FileName = Split(folder, IO.Path.DirectorySeparatorChar)
                     ' The subfolder is created before the recursion. If anything in that subtree
                     ' throws, the rest of that subtree is skipped and logged, and sibling folders
                     ' go on.
