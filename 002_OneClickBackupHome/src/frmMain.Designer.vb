@@ -106,7 +106,6 @@ Partial Class frmMain
         '
         'AutoRetryToolStripMenuItem
         '
-        Me.AutoRetryToolStripMenuItem.Enabled = False
         Me.AutoRetryToolStripMenuItem.Name = "AutoRetryToolStripMenuItem"
         Me.AutoRetryToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
         Me.AutoRetryToolStripMenuItem.Text = "Auto Retry"
