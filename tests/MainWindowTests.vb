@@ -46,6 +46,7 @@ Public Class MainWindowTests
 
         main.cmdExit.PerformClick()
         Assert.True(main.IsDisposed)
+        Assert.False(main.NotifyIcon1.Visible)
         Assert.Equal("/b", Settings.CustumPahts)
     End Sub
 
