@@ -32,10 +32,13 @@ Public Class FileCopyProgressBarTests
     End Sub
 
     <Fact>
-    Public Sub StopsAndReturnsFalseWhenCancelCopyIsSet()
-        Dim bar As New VB_Heaven_Com_FileCopyProgressBar With {.CancelCopy = True}
+    Public Sub StopsAndReturnsFalseWhenCancelCopyIsSetAndTheNextCopyRunsAgain()
+        Dim source As String = RandomFile("source.bin", 600)
+        Dim bar As New VB_Heaven_Com_FileCopyProgressBar With {.CancelCopy = True, .WarnExistsCopy = False}
 
-        Assert.False(bar.FileCopy(RandomFile("source.bin", 600), Path.Combine(Folder, "copy.bin")))
+        Assert.False(bar.FileCopy(source, Path.Combine(Folder, "copy.bin")))
+        Assert.True(bar.FileCopy(source, Path.Combine(Folder, "copy.bin")))
+        Assert.Equal(File.ReadAllBytes(source), File.ReadAllBytes(Path.Combine(Folder, "copy.bin")))
     End Sub
 
     <Fact>
@@ -45,5 +48,15 @@ Public Class FileCopyProgressBarTests
 
         Dim thrown As Exception = Assert.Throws(Of Exception)(Function() New VB_Heaven_Com_FileCopyProgressBar().FileCopy(missing, Path.Combine(Folder, "copy.bin")))
         Assert.Equal(original.Message, thrown.Message)
+    End Sub
+
+    <Fact>
+    Public Sub ACopyWhoseDestinationCannotBeOpenedLeavesTheNextCopyWorking()
+        Dim source As String = RandomFile("source.bin", 600)
+        Dim bar As New VB_Heaven_Com_FileCopyProgressBar
+
+        Assert.Throws(Of Exception)(Function() bar.FileCopy(source, Path.Combine(Folder, "missing", "copy.bin")))
+        Assert.True(bar.FileCopy(source, Path.Combine(Folder, "copy.bin")))
+        Assert.Equal(File.ReadAllBytes(source), File.ReadAllBytes(Path.Combine(Folder, "copy.bin")))
     End Sub
 End Class

@@ -9,7 +9,7 @@ Public Class VB_Heaven_Com_FileCopyProgressBar
     Private PrivMessage As String = ""
 
     ''' <summary>
-    ''' FileCopy never clears this, so once set, every later copy stops on its first pass.
+    ''' FileCopy stops on its next pass once this is set, and clears it, so the next copy runs.
     ''' </summary>
     Public CancelCopy As Boolean
 
@@ -101,6 +101,7 @@ Public Function FileCopy(ByVal SourceFile As String, ByVal Destination As String
                 FileClose(1)
                 FileClose(2)
                 Me.Value = 0
+                CancelCopy = False
                 Return False
             End If
         Next
@@ -112,6 +113,8 @@ Public Function FileCopy(ByVal SourceFile As String, ByVal Destination As String
 
         ' Error handling.
     Catch ex As Exception
+        ' The files are closed so that the next copy can open them again.
+        FileClose(1, 2)
         ' Only the message is kept; the original exception type and stack trace are lost.
         Throw New Exception(ex.Message)
     End Try
