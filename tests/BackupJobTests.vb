@@ -17,6 +17,8 @@ Public Class BackupJobTests
     Public Sub Dispose() Implements IDisposable.Dispose
         Forms.frmShowBackupJob = Nothing
         Forms.frmMain = Nothing
+        Directory.Delete(Source, True)
+        Directory.Delete(Location, True)
     End Sub
 
     ''' <summary>The one backup set under Location, after checking the files a backup of Source leaves.</summary>
@@ -30,24 +32,95 @@ Public Class BackupJobTests
         Return backupSet
     End Function
 
-    <Fact>
-    Public Sub BackupCopiesTheChosenFolderSkipsExceptionsAndLogsEachFile()
-        SaveSettings(Location, Source, "SKIPME")
-        Dim job As Integer = New Random().Next(100000, 900000)
-        Settings.JobNumber = CStr(job - 1)
+    ''' <summary>Clicks Backup on the main window and gives back the backup window's log when its job is done.</summary>
+    Private Shared Function RunBackup() As List(Of String)
         Dim main As frmMain = Forms.frmMain
         main.Show()
-
+        Dim log As List(Of String) = Nothing
         Answering(Function(open) TypeOf open Is frmShowBackupJob AndAlso CType(open, frmShowBackupJob).cmdClose.Enabled,
-                  Sub(done) CType(done, frmShowBackupJob).cmdClose.PerformClick(),
+                  Sub(done)
+                      log = CType(done, frmShowBackupJob).lstShowBackupLog.Items.Cast(Of String)().ToList()
+                      CType(done, frmShowBackupJob).cmdClose.PerformClick()
+                  End Sub,
                   Sub() main.cmdRunbackup.PerformClick())
+        Return log
+    End Function
 
+    <Fact>
+    Public Sub BackupCopiesTheChosenFolderAndEmailSkipsExceptionsAndLogsEachFile()
+        SaveSettings(Location, Source, "SKIPME")
+        Settings.email = True
+        Dim outlook As String = Path.Combine("c:", "documents and settings", Environment.UserName, "Local Settings", "Application Data", "Microsoft", "Outlook")
+        WriteFile(Path.Combine(outlook, "mail.pst"), "m")
+        Dim job As Integer = New Random().Next(100000, 900000)
+        Settings.JobNumber = CStr(job - 1)
+
+        RunBackup()
+
+        Directory.Delete(outlook, True)
         Dim backupSet As String = CheckBackupSet()
+        Assert.Equal("m", File.ReadAllText(Path.Combine(backupSet, "Outlook", "mail.pst")))
         Assert.Equal(CStr(job), File.ReadAllLines(Path.Combine(backupSet, "JobNumber.txt")).Single())
         Assert.Equal(CStr(job), Settings.JobNumber)
         Dim logs As New OCBHomeDataSet.tblLogsDataTable
         Call New OCBHomeDataSetTableAdapters.tblLogsTableAdapter().Fill(logs)
-        Assert.Equal(3, logs.Where(Function(row) row.JobNumber = job).Count())
+        Assert.Equal(4, logs.Where(Function(row) row.JobNumber = job).Count())
+    End Sub
+
+    <Fact>
+    Public Sub BackupGoesOnPastAFailingStepAndCopiesAFolderGivenWithATrailingBackslash()
+        Settings.Exceptions = "SKIPME"
+        Dim missing As String = Path.Combine(Source, "missing")
+        Dim folders As New ListBox
+        folders.Items.AddRange({missing, Source & "\"})
+        Dim job As New frmShowBackupJob With {
+            .ckbMyDocs = New CheckBox, .ckbDesktop = New CheckBox, .ckbEmail = New CheckBox, .ckbFavorites = New CheckBox,
+            .cbOffice = New CheckBox, .cbFonts = New CheckBox, .cbWindows = New CheckBox With {.Checked = True},
+            .txtBackupLocation = Location, .lstBackupLocations = folders}
+
+        Dim left As String = Nothing
+        Answering(Function(open) open Is job AndAlso job.cmdClose.Enabled,
+                  Sub(done)
+                      left = job.lbFilesLeftCount.Text
+                      job.cmdClose.PerformClick()
+                  End Sub,
+                  Sub() job.ShowDialog())
+
+        Dim backupSet As String = CheckBackupSet()
+        Assert.Contains("Error " & missing, File.ReadAllText(Path.Combine(backupSet, "Errors.txt")))
+        Assert.Equal("0", left)
+    End Sub
+
+    ''' <summary>Writes folder\big.bin, a file that claims size bytes and takes no room on the disk.</summary>
+    Private Shared Sub WriteSparseFile(ByVal folder As String, ByVal size As Long)
+        Directory.CreateDirectory(folder)
+        Using stream As New FileStream(Path.Combine(folder, "big.bin"), FileMode.Create)
+            stream.SetLength(size)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(True)>
+    <InlineData(False)>
+    Public Sub WhenSpaceIsShortOnlyTheOldestBackupSetIsDeleted(ByVal hasOldSet As Boolean)
+        ' Four terabytes to back up (an excepted file, so nothing is copied) is more than this disk has free.
+        WriteSparseFile(Path.Combine(Source, "skipme"), 1L << 42)
+        WriteSparseFile(Path.Combine(Location, If(hasOldSet, "0ld photos", "Zebra")), 1L << 42)
+        If hasOldSet Then WriteSparseFile(Path.Combine(Location, "2020_01_02_03_04"), 1L << 42)
+        SaveSettings(Location, Source, "SKIPME")
+
+        Dim log As List(Of String) = RunBackup()
+
+        Assert.False(Directory.Exists(Path.Combine(Location, "2020_01_02_03_04")))
+        If hasOldSet Then
+            Assert.True(Directory.Exists(Path.Combine(Location, "0ld photos")))
+            Assert.Contains("Deleting oldest Backup Job, to Make room for the lastest Backup.", log)
+            Directory.Delete(Path.Combine(Location, "0ld photos"), True)
+            CheckBackupSet()
+        Else
+            Assert.Equal({Path.Combine(Location, "Zebra")}, Directory.GetDirectories(Location))
+            Assert.Contains("Your Backup job exceeds the free space on your backup drive. Please contact you system administer.", log)
+        End If
     End Sub
 
     <Fact>

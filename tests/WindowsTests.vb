@@ -43,7 +43,10 @@ Public Class WindowsTests
         Dim backupSet As String = Path.Combine(BackupPath, "2026_01_02_03_04")
         WriteFile(Path.Combine(backupSet, "My_Documents", "doc.txt"), "d")
         Directory.CreateDirectory(Path.Combine(backupSet, "Desktop"))
+        WriteFile(Path.Combine(backupSet, "Outlook", "mail.pst"), "m")
         WriteFile(Path.Combine(backupSet, other, "sub", "p.txt"), "p")
+        Dim outlook As String = Path.Combine("c:", "documents and settings", Environment.UserName, "Local Settings", "Application Data", "Microsoft", "Outlook")
+        Directory.CreateDirectory(outlook)
         Settings.BackupPath = BackupPath
 
         Using restore As New frmRestoreold
@@ -55,13 +58,45 @@ Public Class WindowsTests
             Assert.False(restore.cbFonts.Enabled)
             Assert.Equal({other}, restore.clbOtherFolders.Items.Cast(Of String)())
 
+            restore.cbEmail.Checked = True
             restore.clbOtherFolders.SetItemChecked(0, True)
             Dim messages As List(Of String) = AnsweringMessageBoxes("OK", Sub() restore.StartRestoreToolStripMenuItem.PerformClick())
             Assert.Equal({"Restore Done"}, messages)
         End Using
 
+        Assert.Equal("m", File.ReadAllText(Path.Combine(outlook, "mail.pst")))
+        Directory.Delete(outlook, True)
         Dim restored As String = "c:\OtherBackedFiles\" & other
         Assert.Equal("p", File.ReadAllText(restored & "\sub\p.txt"))
+        Directory.Delete(restored, True)
+    End Sub
+
+    <Fact>
+    Public Sub ARestoreKeepsItsWindowOpenUntilDoneAndLogsAFolderItCannotMake()
+        Dim other As String = "Blocked" & Job
+        Dim backupSet As String = Path.Combine(BackupPath, "2026_01_02_03_04")
+        File.WriteAllBytes(Path.Combine(Directory.CreateDirectory(Path.Combine(backupSet, other)).FullName, "big.bin"), New Byte(65535) {})
+        WriteFile(Path.Combine(backupSet, other, "sub", "p.txt"), "p")
+        Dim restored As String = Path.Combine("c:", "OtherBackedFiles", other)
+        ' A file where the subfolder should go.
+        WriteFile(Path.Combine(restored, "sub"), "")
+        Settings.BackupPath = BackupPath
+
+        Using restore As New frmRestoreold
+            restore.Show()
+            restore.cbBackups.SelectedIndex = 0
+            restore.clbOtherFolders.SetItemChecked(0, True)
+            Dim messages As List(Of String) = Nothing
+            Answering(Function(open) open Is restore AndAlso Not restore.StartRestoreToolStripMenuItem.Enabled,
+                      Sub(running) running.Close(),
+                      Sub() messages = AnsweringMessageBoxes("OK", Sub() restore.StartRestoreToolStripMenuItem.PerformClick()))
+
+            Assert.False(restore.IsDisposed)
+            Assert.Equal({"Restore Done"}, messages)
+            Assert.Contains(restore.lbLogs.Items.Cast(Of String)(), Function(line) line.EndsWith(other & vbTab & "Error: Folder Will Be skipped"))
+        End Using
+
+        Assert.Equal(65536, New FileInfo(Path.Combine(restored, "big.bin")).Length)
         Directory.Delete(restored, True)
     End Sub
 

@@ -32,6 +32,8 @@ Public Class frmCleanUp
         If MsgBox("Are you shore you want to delete selected backups. ", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.No Then Exit Sub
         Try
             For Each Checked In clbBackups.CheckedItems
+                ' A job number left from the set before must not delete that job's rows again.
+                JobNumber = ""
                 Try
 
                     ' Each list item is "FolderName<Tab>Size", as built in DoWork, so the first
@@ -48,6 +50,7 @@ Public Class frmCleanUp
                     My.Computer.FileSystem.DeleteDirectory(My.Settings.BackupPath & "\" & tmpVar1(LBound(tmpVar1)), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Application.DoEvents()
                 Catch ex As Exception
+                    MsgBox(ex.Message)
                 End Try
                 ' This runs in its own Try, so the log and error rows are deleted even if the
                 ' folder delete failed.
@@ -152,7 +155,8 @@ Public Class frmCleanUp
                 Application.DoEvents()
             Next
         Catch ex As Exception
-
+            ' RunWorkerCompleted gets it as e.Error.
+            Throw
         End Try
 
     End Sub
@@ -168,6 +172,7 @@ Public Class frmCleanUp
             cmdCleanUp.Enabled = True
             cmdRefresh.Enabled = True
             lbStatus.Text = "Update Done"
+            If e.Error IsNot Nothing Then lbStatus.Text = "Done , With Error"
         Catch ex As Exception
             lbStatus.Text = "Done , With Error"
         End Try

@@ -91,6 +91,12 @@ Public Class frmRestoreold
         StartRestoreToolStripMenuItem.Enabled = True
         cbBackups.Enabled = True
     End Sub
+    ''' <summary>
+    ''' Exit is disabled while a restore runs; a close from the title bar waits for it the same way.
+    ''' </summary>
+    Private Sub frmRestoreold_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        e.Cancel = Not ExitToolStripMenuItem.Enabled
+    End Sub
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
@@ -228,6 +234,8 @@ Public Class frmRestoreold
                 CopyFoldersFiles(foundFile, DestPath & "\" & sdirPath(UBound(sdirPath)))
             Next
         Catch ex As Exception
+            ' The rest of this folder is skipped, and the log says so.
+            lbLogs.Items.Add(SourcePath & vbTab & "Error: Folder Will Be skipped")
             Application.DoEvents()
         End Try
     End Sub
@@ -259,7 +267,7 @@ Public Class frmRestoreold
 
         Try
             If cbEmail.Checked Then
-                CopyFoldersFiles((My.Settings.BackupPath & "\" & cbBackups.SelectedItem & "\" & "Outlook"), "c:\documents and settings\" & My.User.Name & "\" & "Local Settings\Application Data\Microsoft\Outlook")
+                CopyFoldersFiles((My.Settings.BackupPath & "\" & cbBackups.SelectedItem & "\" & "Outlook"), "c:\documents and settings\" & Environment.UserName & "\" & "Local Settings\Application Data\Microsoft\Outlook")
                 Application.DoEvents()
             End If
         Catch ex As Exception

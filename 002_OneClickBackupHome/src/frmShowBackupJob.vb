@@ -182,7 +182,7 @@ Public Class frmShowBackupJob
         End Try
         Try
             If ckbEmail.Checked = True Then
-                sngTotal += CalcSpace("c:\documents and settings\" & My.User.Name & "\Local Settings\Application Data\Microsoft\Outlook")
+                sngTotal += CalcSpace("c:\documents and settings\" & Environment.UserName & "\Local Settings\Application Data\Microsoft\Outlook")
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -218,9 +218,14 @@ Public Class frmShowBackupJob
                 Dim Location As String
 
                 For Each Location In lstBackupLocations.Items
-                    If Location.EndsWith("\") = False Then Location = Location & "\"
-                    sngTotal += CalcSpace(Location)
-                    Application.DoEvents()
+                    ' A location that cannot be read adds nothing, and the later ones are still counted.
+                    Try
+                        If Location.EndsWith("\") = False Then Location = Location & "\"
+                        sngTotal += CalcSpace(Location)
+                        Application.DoEvents()
+                    Catch ex As Exception
+
+                    End Try
                 Next
             Catch ex As Exception
 
@@ -253,20 +258,20 @@ Public Class frmShowBackupJob
         If SizeNeed > FreeSpace Then
             'Delete Old Backups
 
-            For Each folder As String In My.Computer.FileSystem.GetDirectories(drive)
-                Fount = True
+            For Each folder As String In My.Computer.FileSystem.GetDirectories(txtBackupLocation)
                 OldestArray = Split(folder, IO.Path.DirectorySeparatorChar)
                 ' Folder names are compared as strings. A "yyyy_MM_dd_HH_mm" stamp is fixed-width
-                ' and zero-padded, so string order is the same as time order. Only names that sort
-                ' below the current stamp can become the oldest.
-                If OldestArray(UBound(OldestArray)) < OldestDate Then
+                ' and zero-padded, so string order is the same as time order. Only backup folders,
+                ' named by such a stamp, that sort below the current stamp can become the oldest.
+                If OldestArray(UBound(OldestArray)) < OldestDate AndAlso OldestArray(UBound(OldestArray)) Like "####_##_##_##_##" Then
+                    Fount = True
                     OldestDate = OldestArray(UBound(OldestArray))
                     OldestFolder = folder
 
                 End If
             Next
-            ' Fount stays False only when the drive lists no folders at all. The job then stops
-            ' without copying anything.
+            ' Fount stays False when the backup location holds no older backup folder. The job then
+            ' stops without copying anything.
             If Fount = False Then
                 lstShowBackupLog.Items.Add("Your Backup job exceeds the free space on your backup drive. Please contact you system administer.")
                 Exit Sub
@@ -274,7 +279,10 @@ Public Class frmShowBackupJob
             Dim newsize As Long
             ' This assumes that deleting the single oldest folder frees its full size. At most one
             ' backup is deleted per run.
+            ' CalcSpace also counts the old backup's files, which are not part of this job.
+            Dim FileCount As Long = TotalFileCount
             newsize = FreeSpace + CalcSpace(OldestFolder)
+            TotalFileCount = FileCount
 
             ' The check runs before the delete, so nothing is removed when one folder would not
             ' free enough space.
@@ -407,7 +415,7 @@ Public Class frmShowBackupJob
                     Exit Try
                 End If
                 My.Computer.FileSystem.CreateDirectory(DestOutlook)
-                CopyFoldersFiles("c:\documents and settings\" & My.User.Name & "\Local Settings\Application Data\Microsoft\Outlook", DestOutlook, ssSummaryName, ssErrorName)
+                CopyFoldersFiles("c:\documents and settings\" & Environment.UserName & "\Local Settings\Application Data\Microsoft\Outlook", DestOutlook, ssSummaryName, ssErrorName)
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -439,17 +447,16 @@ Public Class frmShowBackupJob
         Catch ex As Exception
 
         End Try
-        If cbWindows.Checked = True Then
-            If blnRequestCancel = False Then
-                My.Computer.FileSystem.CreateDirectory(DestWindows)
-                My.Computer.FileSystem.CopyFile("C:\WINDOWS\System32\wpa.dbl", DestWindows & "wpa.dbl")
-                lstShowBackupLog.Items.Add("Windows Activation" & vbTab & "ok")
-                ssSummaryName.WriteLine("Windows Activation" & vbTab & "ok")
-                Application.DoEvents()
-            End If
-        End If
         Try
-
+            If cbWindows.Checked = True Then
+                If blnRequestCancel = False Then
+                    My.Computer.FileSystem.CreateDirectory(DestWindows)
+                    My.Computer.FileSystem.CopyFile("C:\WINDOWS\System32\wpa.dbl", DestWindows & "wpa.dbl")
+                    lstShowBackupLog.Items.Add("Windows Activation" & vbTab & "ok")
+                    ssSummaryName.WriteLine("Windows Activation" & vbTab & "ok")
+                    Application.DoEvents()
+                End If
+            End If
         Catch ex As Exception
 
         End Try
@@ -459,20 +466,28 @@ Public Class frmShowBackupJob
                 If blnRequestCancel = True Then
                     Continue For
                 End If
-                If SingleLocation.EndsWith("\") Then
-                    SingleLocation = SingleLocation & SingleLocation & "\"
-                    CopyFrom = Split(SingleLocation, "\")
-                    ErrorsFop = Split(CopyFrom(0), ":")
-                    Drive = OutputFolder & ErrorsFop(0) & "_Drive"
-                    My.Computer.FileSystem.CreateDirectory(Drive)
-                    CopyTo = CopyFrom(0) & "\"
-                Else
-                    CopyFrom = Split(SingleLocation, IO.Path.DirectorySeparatorChar)
-                    Drive = OutputFolder & CopyFrom(UBound(CopyFrom)) & "\"
-                    My.Computer.FileSystem.CreateDirectory(Drive)
-                    CopyTo = SingleLocation
-                End If
-                CopyFoldersFiles(CopyTo, Drive, ssSummaryName, ssErrorName)
+                Try
+                    ' Only a drive root, such as "D:\", ends in ":\"; the whole drive goes to D_Drive.
+                    If SingleLocation.EndsWith(":\") Then
+                        SingleLocation = SingleLocation & SingleLocation & "\"
+                        CopyFrom = Split(SingleLocation, "\")
+                        ErrorsFop = Split(CopyFrom(0), ":")
+                        Drive = OutputFolder & ErrorsFop(0) & "_Drive"
+                        My.Computer.FileSystem.CreateDirectory(Drive)
+                        CopyTo = CopyFrom(0) & "\"
+                    Else
+                        CopyFrom = Split(SingleLocation.TrimEnd("\"c), IO.Path.DirectorySeparatorChar)
+                        Drive = OutputFolder & CopyFrom(UBound(CopyFrom)) & "\"
+                        My.Computer.FileSystem.CreateDirectory(Drive)
+                        CopyTo = SingleLocation
+                    End If
+                    CopyFoldersFiles(CopyTo, Drive, ssSummaryName, ssErrorName)
+                Catch ex As Exception
+                    ' A location that cannot be read is logged and skipped, and the later ones go on.
+                    lstShowBackupLog.Items.Add(SingleLocation & vbTab & "Error: Folder Will Be skipped")
+                    ssErrorName.WriteLine("Error " & SingleLocation & ex.ToString)
+                    dbAddError.InsertError(JobNumber, SingleLocation, ex.Message)
+                End Try
             Next
         Catch ex As Exception
 
