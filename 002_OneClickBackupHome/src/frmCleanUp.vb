@@ -1,5 +1,4 @@
 Option Explicit On
-Imports System.IO.Compression
 Imports System.IO
 
 
@@ -22,12 +21,12 @@ Public Class frmCleanUp
     End Sub
 
     Private Sub cmdCleanUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCleanUp.Click
-        Dim Checked As Object
-        Dim tmpVar1 As Object
+        Dim Checked As String
+        Dim ItemParts() As String
         Dim CurrentFile As StreamReader
         Dim JobNumber As Object = ""
-        Dim TableAdapter2 As New OCBHomeDataSetTableAdapters.tblLogsTableAdapter
-        Dim TableAdapter1 As New OCBHomeDataSetTableAdapters.tblErrorsTableAdapter
+        Dim LogsTableAdapter As New OCBHomeDataSetTableAdapters.tblLogsTableAdapter
+        Dim ErrorsTableAdapter As New OCBHomeDataSetTableAdapters.tblErrorsTableAdapter
 
         If MsgBox("Are you shore you want to delete selected backups. ", MsgBoxStyle.YesNo, Nothing) = MsgBoxResult.No Then Exit Sub
         Try
@@ -38,16 +37,16 @@ Public Class frmCleanUp
 
                     ' Each list item is "FolderName<Tab>Size", as built in DoWork, so the first
                     ' part is the backup folder's name.
-                    tmpVar1 = Split(CType(Checked, String), Chr(9))
+                    ItemParts = Split(Checked, vbTab)
                     'Get The Job Number
-                    CurrentFile = My.Computer.FileSystem.OpenTextFileReader(My.Settings.BackupPath & "\" & tmpVar1(LBound(tmpVar1)) & "\JobNumber.txt")
+                    CurrentFile = My.Computer.FileSystem.OpenTextFileReader(My.Settings.BackupPath & "\" & ItemParts(LBound(ItemParts)) & "\JobNumber.txt")
                     JobNumber = CurrentFile.ReadLine
                     ' The reader must be closed before the folder is deleted, or the open file
                     ' blocks the delete.
                     CurrentFile.Close()
                     ' This removes JobNumber.txt along with the folder, which is why the job
                     ' number is read first.
-                    My.Computer.FileSystem.DeleteDirectory(My.Settings.BackupPath & "\" & tmpVar1(LBound(tmpVar1)), FileIO.DeleteDirectoryOption.DeleteAllContents)
+                    My.Computer.FileSystem.DeleteDirectory(My.Settings.BackupPath & "\" & ItemParts(LBound(ItemParts)), FileIO.DeleteDirectoryOption.DeleteAllContents)
                     Application.DoEvents()
                 Catch ex As Exception
                     MsgBox(ex.Message)
@@ -57,8 +56,8 @@ Public Class frmCleanUp
                 Try
                     ' Val reads the leading digits, so "42" gives 42 and a non-numeric or empty
                     ' line gives 0.
-                    TableAdapter2.DeleteByJobNumber(CType(Val(JobNumber.ToString), System.Nullable(Of Integer)))
-                    TableAdapter1.DeleteByJobNumber(CType(Val(JobNumber.ToString), System.Nullable(Of Integer)))
+                    LogsTableAdapter.DeleteByJobNumber(Val(JobNumber.ToString))
+                    ErrorsTableAdapter.DeleteByJobNumber(Val(JobNumber.ToString))
                 Catch ex As Exception
                 End Try
             Next
@@ -91,15 +90,14 @@ Public Class frmCleanUp
     Private Function CalcSpace(ByVal strPathStart As String) As Long
         Dim TmpFile As String
         Dim TmpDir As String
-        Dim CalcSpace_RET As Long
-        CalcSpace_RET = 0
+        Dim TotalSize As Long = 0
 
         Try
             ' Files or folders that cannot be read are skipped and count as 0 bytes, so the total
             ' can be low.
             For Each TmpFile In My.Computer.FileSystem.GetFiles(strPathStart)
                 Try
-                    CalcSpace_RET = CalcSpace_RET + My.Computer.FileSystem.GetFileInfo(TmpFile).Length
+                    TotalSize = TotalSize + My.Computer.FileSystem.GetFileInfo(TmpFile).Length
                 Catch ex As Exception
 
                 End Try
@@ -111,47 +109,43 @@ Public Class frmCleanUp
         Try
             For Each TmpDir In My.Computer.FileSystem.GetDirectories(strPathStart)
                 Try
-                    CalcSpace_RET = CalcSpace_RET + CalcSpace(TmpDir)
+                    TotalSize = TotalSize + CalcSpace(TmpDir)
                 Catch ex As Exception
                 End Try
                 Application.DoEvents()
             Next
         Catch ex As Exception
         End Try
-        Return CalcSpace_RET
+        Return TotalSize
     End Function
 
     Private Function ConvetToTBGBMBKB(ByVal FileSize As Long)
-        Dim tmpVar As String
-        tmpVar = ""
-        Dim numSwitchTmp As Long
-        numSwitchTmp = FileSize
+        Dim Size As String = ""
         ' The limits are powers of 1024. For example, 1610612736 bytes shows as 1.50 GB, while
         ' exactly 1048576 bytes stays in KB.
-        If numSwitchTmp > 1099511627776 Then
-            tmpVar = FormatNumber(FileSize / 1099511627776, 2) & " TB"
-        ElseIf numSwitchTmp > 1073741824 Then
-            tmpVar = FormatNumber(FileSize / 1073741824, 2) & " GB"
-        ElseIf numSwitchTmp > 1048576 Then
-            tmpVar = FormatNumber(FileSize / 1048576, 2) & " MB"
+        If FileSize > 1099511627776 Then
+            Size = FormatNumber(FileSize / 1099511627776, 2) & " TB"
+        ElseIf FileSize > 1073741824 Then
+            Size = FormatNumber(FileSize / 1073741824, 2) & " GB"
+        ElseIf FileSize > 1048576 Then
+            Size = FormatNumber(FileSize / 1048576, 2) & " MB"
         Else
-            tmpVar = FormatNumber(FileSize / 1024, 2) & " KB"
+            Size = FormatNumber(FileSize / 1024, 2) & " KB"
         End If
-        Return tmpVar
+        Return Size
     End Function
 
     Private Sub BackgroundWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker.DoWork
         Try
             ' Each top-level folder under BackupPath is listed as one backup.
-            For Each tmpVar As Object In My.Computer.FileSystem.GetDirectories(My.Settings.BackupPath)
+            For Each Folder As String In My.Computer.FileSystem.GetDirectories(My.Settings.BackupPath)
                 Dim FolderSize As Long
-                Dim FolderSizeString As Object
-                Dim FolderName As Object
-                FolderSize = 0
-                FolderSize = CalcSpace(CType(tmpVar, String))
+                Dim FolderSizeString As String
+                Dim FolderName() As String
+                FolderSize = CalcSpace(Folder)
                 FolderSizeString = ConvetToTBGBMBKB(FolderSize)
-                FolderName = Split(CType(tmpVar, String), IO.Path.DirectorySeparatorChar)
-                BackgroundWorker.ReportProgress(0, (FolderName(UBound(FolderName)) & Chr(9) & FolderSizeString).ToString)
+                FolderName = Split(Folder, IO.Path.DirectorySeparatorChar)
+                BackgroundWorker.ReportProgress(0, FolderName(UBound(FolderName)) & vbTab & FolderSizeString)
                 Application.DoEvents()
             Next
         Catch ex As Exception
