@@ -26,24 +26,22 @@ Public Class frmRestoreold
         ' There is no Try here, so an unreadable backup folder raises from this handler.
         For Each foundFile As String In My.Computer.FileSystem.GetDirectories(My.Settings.BackupPath & "\" & cbBackups.SelectedItem)
             Dim FoundPath() As String
-            Dim ck As Boolean
             FoundPath = Split(foundFile, IO.Path.DirectorySeparatorChar)
-            ck = True
             ' A known folder name enables its check box. Any other folder name is offered in
             ' clbOtherFolders.
-            If ck = (FoundPath(UBound(FoundPath)) = "My_Documents") Then
+            If FoundPath(UBound(FoundPath)) = "My_Documents" Then
                 cbMyDocs.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Desktop") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Desktop" Then
                 cbDesktop.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Outlook") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Outlook" Then
                 cbEmail.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Favorites") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Favorites" Then
                 cbFavorites.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Fonts") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Fonts" Then
                 cbFonts.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Office") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Office" Then
                 cbOffice.Enabled = True
-            ElseIf ck = (FoundPath(UBound(FoundPath)) = "Windows") Then
+            ElseIf FoundPath(UBound(FoundPath)) = "Windows" Then
                 cbWindows.Enabled = True
             Else
                 clbOtherFolders.Items.Add(FoundPath(UBound(FoundPath)))
@@ -101,23 +99,23 @@ Public Class frmRestoreold
         Me.Close()
     End Sub
     Private Function CalcSpace(ByVal strPathStart As String) As Long
-        Dim strFileSize As Long = 0
+        Dim TotalSize As Long = 0
         'Look for files in the first path
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(strPathStart)
             ' Every file seen adds one to TotalFileCount, which is the divisor for the overall
             ' progress bar.
-            strFileSize += My.Computer.FileSystem.GetFileInfo(foundFile).Length
+            TotalSize += My.Computer.FileSystem.GetFileInfo(foundFile).Length
             TotalFileCount += 1
             Application.DoEvents()
         Next
 
         'Now look for directories and run recursively
         For Each foundFile As String In My.Computer.FileSystem.GetDirectories(strPathStart)
-            strFileSize += CalcSpace(foundFile)
+            TotalSize += CalcSpace(foundFile)
             Application.DoEvents()
         Next
 
-        Return strFileSize
+        Return TotalSize
     End Function
     Private Function CalcBackupSpace() As Long
         Dim TotalSpace As Long = 0
