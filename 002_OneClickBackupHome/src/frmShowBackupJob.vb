@@ -42,7 +42,7 @@ Public Class frmShowBackupJob
         frmMain.IsBackupRunning = False
     End Sub
 
-    Private Sub Dialog1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmShowBackupJob_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Call StartTimer()
         ' The job number is raised before the backup starts. It tags log rows, error rows and
         ' JobNumber.txt for this run.
@@ -91,12 +91,12 @@ Public Class frmShowBackupJob
     Private Function CalcSpace(ByVal strPathStart As String) As Long
         Dim s As String
         Dim t As String
-        Dim sngTotal As Long = 0
+        Dim TotalSize As Long = 0
         For Each s In My.Computer.FileSystem.GetFiles(strPathStart)
             Try
                 ' An unreadable file is logged and left out of both the total size and the file
                 ' count.
-                sngTotal += My.Computer.FileSystem.GetFileInfo(s).Length
+                TotalSize += My.Computer.FileSystem.GetFileInfo(s).Length
                 TotalFileCount = TotalFileCount + 1
                 Application.DoEvents()
             Catch ex As Exception
@@ -108,16 +108,16 @@ Public Class frmShowBackupJob
 
         For Each t In My.Computer.FileSystem.GetDirectories(strPathStart)
             Try
-                sngTotal += CalcSpace(t)
+                TotalSize += CalcSpace(t)
                 Application.DoEvents()
             Catch ex As Exception
                 lstShowBackupLog.Items.Add(ex.ToString)
             End Try
         Next
-        Return sngTotal
+        Return TotalSize
     End Function
     Private Function CalcBackupSpace() As Long
-        Dim sngTotal As Long = 0
+        Dim TotalSize As Long = 0
         Try
             Dim OS As String
             OS = My.Computer.Info.OSVersion
@@ -127,7 +127,7 @@ Public Class frmShowBackupJob
             If OS = "5.1.2600" Then
                 Try
                     If ckbMyDocs.Checked = True Then
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
                         Application.DoEvents()
                     End If
                 Catch ex As Exception
@@ -136,9 +136,9 @@ Public Class frmShowBackupJob
             ElseIf OS = "6.1.7600.0" Then
                 Try
                     If ckbMyDocs.Checked = True Then
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyPictures)
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyMusic)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyPictures)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyMusic)
                         Application.DoEvents()
                     End If
                 Catch ex As Exception
@@ -147,9 +147,9 @@ Public Class frmShowBackupJob
             Else
                 Try
                     If ckbMyDocs.Checked = True Then
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyPictures)
-                        sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyMusic)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyDocuments)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyPictures)
+                        TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.MyMusic)
                         Application.DoEvents()
                     End If
                 Catch ex As Exception
@@ -162,7 +162,7 @@ Public Class frmShowBackupJob
         End Try
         Try
             If ckbDesktop.Checked = True Then
-                sngTotal += CalcSpace(My.Computer.FileSystem.SpecialDirectories.Desktop)
+                TotalSize += CalcSpace(My.Computer.FileSystem.SpecialDirectories.Desktop)
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -174,7 +174,7 @@ Public Class frmShowBackupJob
                 ' If the Favorites value is missing, Nothing is passed on. The throw is caught and
                 ' this category adds 0 bytes.
                 FavFolder = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Explorer\User Shell Folders", "Favorites", Nothing)
-                sngTotal += CalcSpace(FavFolder)
+                TotalSize += CalcSpace(FavFolder)
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -182,7 +182,7 @@ Public Class frmShowBackupJob
         End Try
         Try
             If ckbEmail.Checked = True Then
-                sngTotal += CalcSpace("c:\documents and settings\" & Environment.UserName & "\Local Settings\Application Data\Microsoft\Outlook")
+                TotalSize += CalcSpace("c:\documents and settings\" & Environment.UserName & "\Local Settings\Application Data\Microsoft\Outlook")
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -191,7 +191,7 @@ Public Class frmShowBackupJob
 
         Try
             If cbFonts.Checked = True Then
-                sngTotal += CalcSpace("C:\WINDOWS\Fonts")
+                TotalSize += CalcSpace("C:\WINDOWS\Fonts")
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -199,7 +199,7 @@ Public Class frmShowBackupJob
         End Try
         Try
             If cbOffice.Checked = True Then
-                sngTotal += CalcSpace("C:\Documents and Settings\All Users\Application Data\Microsoft\OFFICE\DATA")
+                TotalSize += CalcSpace("C:\Documents and Settings\All Users\Application Data\Microsoft\OFFICE\DATA")
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -207,7 +207,7 @@ Public Class frmShowBackupJob
         End Try
         Try
             If cbWindows.Checked = True Then
-                sngTotal += My.Computer.FileSystem.GetFileInfo("C:\WINDOWS\System32\wpa.dbl").Length
+                TotalSize += My.Computer.FileSystem.GetFileInfo("C:\WINDOWS\System32\wpa.dbl").Length
                 Application.DoEvents()
             End If
         Catch ex As Exception
@@ -221,7 +221,7 @@ Public Class frmShowBackupJob
                     ' A location that cannot be read adds nothing, and the later ones are still counted.
                     Try
                         If Location.EndsWith("\") = False Then Location = Location & "\"
-                        sngTotal += CalcSpace(Location)
+                        TotalSize += CalcSpace(Location)
                         Application.DoEvents()
                     Catch ex As Exception
 
@@ -231,7 +231,7 @@ Public Class frmShowBackupJob
 
             End Try
         End If
-        Return sngTotal
+        Return TotalSize
     End Function
 
     Private Sub PreBackup()
@@ -249,8 +249,8 @@ Public Class frmShowBackupJob
         DateTimeStamp = OldestDate
         OldestFolder = ""
 
-        Dim txtServer As String() = Split(txtBackupLocation, "\")
-        Dim drive As String = txtServer(LBound(txtServer))
+        Dim LocationParts As String() = Split(txtBackupLocation, "\")
+        Dim drive As String = LocationParts(LBound(LocationParts))
 
 
         FreeSpace = My.Computer.FileSystem.GetDriveInfo(drive.ToString).AvailableFreeSpace
@@ -303,9 +303,9 @@ Public Class frmShowBackupJob
 
         lstShowBackupLog.Items.Add("Runing Backup Job. This May Take a Minite Or Two.")
         Dim CopyFrom() As String
-        Dim CopyTo As String
-        Dim Drive As String
-        Dim ErrorsFop As String()
+        Dim SourceFolder As String
+        Dim DestFolder As String
+        Dim DriveParts As String()
         Dim myLog As System.Diagnostics.EventLog = New System.Diagnostics.EventLog("Application", _
                     ".", "One Click Backup")
         ' Write a new entry to the event log. 
@@ -471,17 +471,17 @@ Public Class frmShowBackupJob
                     If SingleLocation.EndsWith(":\") Then
                         SingleLocation = SingleLocation & SingleLocation & "\"
                         CopyFrom = Split(SingleLocation, "\")
-                        ErrorsFop = Split(CopyFrom(0), ":")
-                        Drive = OutputFolder & ErrorsFop(0) & "_Drive"
-                        My.Computer.FileSystem.CreateDirectory(Drive)
-                        CopyTo = CopyFrom(0) & "\"
+                        DriveParts = Split(CopyFrom(0), ":")
+                        DestFolder = OutputFolder & DriveParts(0) & "_Drive"
+                        My.Computer.FileSystem.CreateDirectory(DestFolder)
+                        SourceFolder = CopyFrom(0) & "\"
                     Else
                         CopyFrom = Split(SingleLocation.TrimEnd("\"c), IO.Path.DirectorySeparatorChar)
-                        Drive = OutputFolder & CopyFrom(UBound(CopyFrom)) & "\"
-                        My.Computer.FileSystem.CreateDirectory(Drive)
-                        CopyTo = SingleLocation
+                        DestFolder = OutputFolder & CopyFrom(UBound(CopyFrom)) & "\"
+                        My.Computer.FileSystem.CreateDirectory(DestFolder)
+                        SourceFolder = SingleLocation
                     End If
-                    CopyFoldersFiles(CopyTo, Drive, ssSummaryName, ssErrorName)
+                    CopyFoldersFiles(SourceFolder, DestFolder, ssSummaryName, ssErrorName)
                 Catch ex As Exception
                     ' A location that cannot be read is logged and skipped, and the later ones go on.
                     lstShowBackupLog.Items.Add(SingleLocation & vbTab & "Error: Folder Will Be skipped")
@@ -513,7 +513,7 @@ Public Class frmShowBackupJob
     Private Sub CopyFoldersFiles(ByVal SourcePath As String, ByVal DestPath As String, ByRef swOutput As System.IO.StreamWriter, ByRef swErrors As System.IO.StreamWriter)
         ' The exception list is read again on every recursive call.
         Dim exceptionsQ() = My.Settings.Exceptions.Split("|")
-        Dim RunCopy As Boolean = False
+        Dim SkipCopy As Boolean = False
 
         Dim CopyFileSize
         Dim f As String
@@ -551,19 +551,19 @@ Public Class frmShowBackupJob
                             ' path skips the copy. The file is still logged as OK and counted as
                             ' done.
                             If UCase(f).Contains(exceptionsQ(i)) Then
-                                RunCopy = True
+                                SkipCopy = True
                             End If
                         End If
                     Next
                 Catch ex As Exception
                     swErrors.WriteLine("Error " & ex.ToString)
                 End Try
-                If RunCopy = False Then
+                If SkipCopy = False Then
                     ProFileCopy.FileCopy(f, DestPath & "\" & FileName(UBound(FileName)))
                 End If
-                ' RunCopy is declared once per call, not per file. Without this reset, one
+                ' SkipCopy is declared once per call, not per file. Without this reset, one
                 ' excluded file would also skip every later file in the same folder.
-                RunCopy = False
+                SkipCopy = False
                 dbAddlog.InsertLog(JobNumber, Date.Now, f, DestPath & "\" & FileName(UBound(FileName)))
                 objdonecount += CopyFileSize
 
@@ -682,26 +682,26 @@ Public Class frmShowBackupJob
         Return Size
     End Function
     ''' <summary>
-    ''' Bytes become KB, then KB per second. Save1 and Save2 are Long, so each result is rounded to
-    ''' a whole number. Example: 20971520 bytes over 10 s gives 20480 KB, then 2048 KB/s, shown as
+    ''' Bytes become KB, then KB per second. Both are Long, so each result is rounded to a whole
+    ''' number. Example: 20971520 bytes over 10 s gives 20480 KB, then 2048 KB/s, shown as
     ''' "2.00 MBs".
     ''' </summary>
-    Private Function SpeedOfTranfer(ByVal FilesProssesed As Long, ByVal TimeInSecents As Long)
-        Dim Save1 As Long
-        Dim Save2 As Long
+    Private Function SpeedOfTranfer(ByVal BytesProcessed As Long, ByVal TimeInSecents As Long)
+        Dim KBProcessed As Long
+        Dim KBPerSecond As Long
         Dim formatName As String
         ' In the first second the elapsed time is 0. Using 1 avoids dividing by zero.
         If TimeInSecents <= 0 Then TimeInSecents = 1
-        Save1 = FormatNumber(FilesProssesed / 1024, 2)
-        Save2 = FormatNumber(Save1 / TimeInSecents, 2)
+        KBProcessed = FormatNumber(BytesProcessed / 1024, 2)
+        KBPerSecond = FormatNumber(KBProcessed / TimeInSecents, 2)
 
-        Select Case Save2
+        Select Case KBPerSecond
             Case Is > 1048576
-                formatName = FormatNumber(Save2 / 1048576, 2) & " GBs"
+                formatName = FormatNumber(KBPerSecond / 1048576, 2) & " GBs"
             Case Is > 1024
-                formatName = FormatNumber(Save2 / 1024, 2) & " MBs"
+                formatName = FormatNumber(KBPerSecond / 1024, 2) & " MBs"
             Case Else
-                formatName = Save2 & " KBs"
+                formatName = KBPerSecond & " KBs"
         End Select
         Return formatName
     End Function
@@ -720,7 +720,7 @@ Public Class frmShowBackupJob
     ''' call also sets FinishedTimeStamp in whole seconds.
     ''' </summary>
     Function ElapsedTime() As String
-        Dim intElapsed As Long, intHours As Integer, intSeconds As Integer
+        Dim intElapsed As Long, intMinutes As Integer, intSeconds As Integer
         If EndPointer = 0 Then
             intElapsed = GetTickCount() - BeginPointer
         Else
@@ -732,17 +732,17 @@ Public Class frmShowBackupJob
             ' Example: 7 s is shown as "00:00:7".
             ElapsedTime = Format("00:00:" & intElapsed, "")
         Else
-            ' intHours holds whole minutes here and intDays whole hours. Example: 3725 s gives 62
-            ' and 5, then 1 and 2, shown as "1:2:5" with no zero padding.
-            intHours = CInt(intElapsed \ 60)
+            ' Example: 3725 s gives 62 minutes and 5 seconds, then 1 hour and 2 minutes, shown as
+            ' "1:2:5" with no zero padding.
+            intMinutes = CInt(intElapsed \ 60)
             intSeconds = CInt(intElapsed Mod 60)
-            If intHours >= 60 Then
-                Dim intDays As Integer
-                intDays = intHours \ 60
-                intHours = intHours Mod 60
-                ElapsedTime = Format(intDays & ":" & intHours & ":" & intSeconds, "")
+            If intMinutes >= 60 Then
+                Dim intHours As Integer
+                intHours = intMinutes \ 60
+                intMinutes = intMinutes Mod 60
+                ElapsedTime = Format(intHours & ":" & intMinutes & ":" & intSeconds, "")
             Else
-                ElapsedTime = Format("00:" & intHours & ":" & intSeconds, "")
+                ElapsedTime = Format("00:" & intMinutes & ":" & intSeconds, "")
             End If
         End If
     End Function
@@ -759,7 +759,7 @@ Public Class frmShowBackupJob
 
     End Sub
 
-    Private Sub Timer1_Tick_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         My.Application.DoEvents()
         TimEslapsted.Text = "Time Elapsed: " & ElapsedTime()
     End Sub
