@@ -253,7 +253,7 @@ Public Class frmShowBackupJob
         Dim drive As String = LocationParts(LBound(LocationParts))
 
 
-        FreeSpace = My.Computer.FileSystem.GetDriveInfo(drive.ToString).AvailableFreeSpace
+        FreeSpace = My.Computer.FileSystem.GetDriveInfo(drive).AvailableFreeSpace
         Dim Fount As Boolean = False
         If SizeNeed > FreeSpace Then
             'Delete Old Backups
@@ -640,14 +640,12 @@ Public Class frmShowBackupJob
 
         lbErrorCount.Text = ErrorCount
         lbDoneCount.Text = FilesDoneCount
-        Dim TotalProssed As Object
-        Dim TotalLeft As Object
+        Dim TotalProssed As Long
+        Dim TotalLeft As Long
 
-        ' Adding "" turns the sum into a string. The subtraction below converts it back to a
-        ' number through late binding.
-        TotalProssed = FilesDoneCount + ErrorCount & ""
+        TotalProssed = FilesDoneCount + ErrorCount
         lbTotalCount.Text = TotalProssed
-        TotalLeft = (TotalFileCount) - TotalProssed
+        TotalLeft = TotalFileCount - TotalProssed
 
         lbFilesLeftCount.Text = TotalLeft
         lbProssed.Text = ConvetToTBGBMBKB(SizeProssed)
