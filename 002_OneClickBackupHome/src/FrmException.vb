@@ -18,7 +18,7 @@ Public Class FrmException
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub FrmException_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim arrayExceptions() As Object
+        Dim arrayExceptions() As String
         Dim i As Long
         ' An empty setting splits into one empty piece, and "A||B" has an empty middle piece; the
         ' loop skips both.

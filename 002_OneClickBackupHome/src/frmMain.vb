@@ -25,7 +25,7 @@ Public Class frmMain
             .Fonts = cbFonts.Checked
             .AutoRetry = AutoRetryToolStripMenuItem.Checked
         End With
-        ' Folders are joined with "|", which Windows paths cannot contain, so Form1_Load can split
+        ' Folders are joined with "|", which Windows paths cannot contain, so frmMain_Load can split
         ' them back apart. With an empty list the saved value is "".
         For Each item In lstBackupFolders.Items
             If Not addeditem.Length = 0 Then
@@ -48,7 +48,7 @@ Public Class frmMain
     End Sub
 
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ckbDesktop.Checked = My.Settings.Desktop
         ckbEmail.Checked = My.Settings.email
@@ -185,8 +185,8 @@ Public Class frmMain
             FolderBrowserDialog1.SelectedPath = txbBackupLoaction.Text
         End If
 
-        ' The dialog result is not checked. When the box already held a path, 595 preset it, so a
-        ' cancel keeps that path.
+        ' The dialog result is not checked. When the box already held a path, SelectedPath was
+        ' preset to it above, so a cancel keeps that path.
         FolderBrowserDialog1.ShowDialog()
 
 
