@@ -34,22 +34,17 @@ End Property
 
 Public Function FileCopy(ByVal SourceFile As String, ByVal Destination As String) As Boolean
 
-    Dim I As Integer, X As Integer, SourceLength As Long
-    Dim SourcePath As String
+    Dim I As Integer, LastBlock As Integer, SourceLength As Long
     Dim Buffer As String
-    Dim DestinationPath As String
     
     Try
    
         Value = 0 ' Reset progress bar.
 
         Buffer = Space(256) ' Set buffer.
-        ' Assign source and destination files.
-        SourcePath = SourceFile
-        DestinationPath = Destination
         
         ' If destination file exists, ask to overwrite.
-        If Dir(DestinationPath) <> "" Then
+        If Dir(Destination) <> "" Then
         If WarnExistsCopy = True Then
             If Message = vbNullString Then
                 If MessageBox.Show(" already exists. Copy over old file? ", "", System.Windows.Forms.MessageBoxButtons.OKCancel, MessageBoxIcon.Warning) = System.Windows.Forms. DialogResult.Cancel Then
@@ -62,29 +57,30 @@ Public Function FileCopy(ByVal SourceFile As String, ByVal Destination As String
             End If
         End If
         ' Remove the old file so no old data is left behind.
-        Kill(DestinationPath)
+        Kill(Destination)
         End If
 
         ' Get length of source file.
-        SourceLength = FileLen(SourcePath)
+        SourceLength = FileLen(SourceFile)
 
         ' Calculate total iterations for Do loop & set Progress bar.
-        X = CInt(SourceLength / 256)
+        LastBlock = CInt(SourceLength / 256)
         Me.Minimum = 0
-        Me.Maximum = 1 + X
+        Me.Maximum = 1 + LastBlock
 
         ' Open files.
-        FileOpen(1, SourcePath, OpenMode.Binary)
-        FileOpen(2, DestinationPath, OpenMode.Binary)
+        FileOpen(1, SourceFile, OpenMode.Binary)
+        FileOpen(2, Destination, OpenMode.Binary)
 
         ' Perform copy.
         Me.Visible = True
-        For I = 0 To X
+        For I = 0 To LastBlock
             If CancelCopy <> True Then
                 ' Shrink the buffer for the last partial block.
                 If SourceLength - CLng(I) * 256 < 256 Then
-                    ' CInt rounds to nearest, so X can exceed the whole blocks: 700 bytes gives X
-                    ' = 3, and block 3 starts past the end, where Max keeps the size at zero.
+                    ' CInt rounds to nearest, so LastBlock can exceed the whole blocks: 700 bytes
+                    ' gives LastBlock = 3, and block 3 starts past the end, where Max keeps the
+                    ' size at zero.
                     Buffer = Space(CInt(Math.Max(0, SourceLength - CLng(I) * 256)))
                 End If
                 ' Get 256 bytes from 1 file and put in another.
